@@ -81,3 +81,12 @@ Public Class dregister
     End Function
 
 End Class
+
+Namespace Global.EnomApi
+
+    Public Module EnomSettings
+        ' The host of Enom's reseller interface, which dregister posts its purchase commands to.
+        Public Const enomurl As String = "reseller.enom.com"
+    End Module
+
+End Namespace

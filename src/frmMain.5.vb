@@ -7,7 +7,6 @@ Imports Microsoft.Win32
 Imports ICSharpCode.SharpZipLib.Zip
 Imports ICSharpCode.SharpZipLib.Core
 Imports System.Security.Cryptography
-Imports System.Data.SqlClient
 
 Partial Public Class frmMain
     Inherits System.Windows.Forms.Form

@@ -203,4 +203,42 @@ Namespace MSNSearch
         End Sub
     End Class
 
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.microsoft.com/MSNSearch/2005/09/fex")> _
+    Public Class SearchResponse
+
+        <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=False)> _
+        Public Responses() As SourceResponse
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+    End Class
+
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.microsoft.com/MSNSearch/2005/09/fex")> _
+    Public Class SourceResponse
+
+        Public Source As SourceType
+
+        Public Total As Integer
+
+        <System.Xml.Serialization.XmlArrayItemAttribute(IsNullable:=False)> _
+        Public Results() As Result
+
+        Public Sub New()
+            MyBase.New()
+        End Sub
+    End Class
+
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.microsoft.com/MSNSearch/2005/09/fex")> _
+    Public Class Location
+    End Class
+
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.microsoft.com/MSNSearch/2005/09/fex")> _
+    Public Class Address
+    End Class
+
+    <System.Xml.Serialization.XmlTypeAttribute([Namespace]:="http://schemas.microsoft.com/MSNSearch/2005/09/fex")> _
+    Public Class SearchTag
+    End Class
+
 End Namespace
