@@ -1,0 +1,31 @@
+Public Class StartTests
+
+    <Fact>
+    Public Sub StartsAsTheDemoWithItsDialogs()
+        DFT().DeleteValue("M", False)
+        DFT().SetValue("W", 0)
+        Seen.Clear()
+        Using f = Start()
+            Assert.Equal("ZensaFen Demo - 30 minutes remaining", f.Text)
+            Assert.Equal(6, f.TabControl1.TabPages.Count)
+            Assert.True(f.Timer4.Enabled)
+            Assert.Equal({"ZensaFen Registration", "Warning"}, Seen)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ColumnClickSortsByNumberThenReverses()
+        Dim path = IO.Path.GetTempFileName()
+        IO.File.WriteAllLines(path, {"bbb.com,2", "a.net,10", "cc.org,9"})
+        Using f = Start()
+            f.TabControl1.SelectedTab = f.TabPage2
+            Answering(Sub() Click(f, "Button22_Click"), Pick(f.OpenFile, path))
+            Dim names = Function() String.Join(" ", f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+            Click(f, "ListView1_ColumnClick", New ColumnClickEventArgs(1))
+            Assert.Equal("bbb.com cc.org a.net", names())
+            Click(f, "ListView1_ColumnClick", New ColumnClickEventArgs(1))
+            Assert.Equal("a.net cc.org bbb.com", names())
+        End Using
+    End Sub
+
+End Class
