@@ -10,7 +10,7 @@ Partial Public Class frmMain
 
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         progtitle = "ZensaFen"
-        version = My.Application.Info.Version.ToString()
+        version = GetType(frmMain).Assembly.GetName().Version.ToString()
         lvwColumnSorter = New ListViewColumnSorter
         ' register's Button10 stores R and the licence server's answer T; Timer4 stores the demo
         ' minutes left, times 17, as M; the warning's check box stores W.
