@@ -596,7 +596,9 @@ Partial Public Class frmMain
         'TabControl1
         '
         Me.TabControl1.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.TabControl1.Location = New System.Drawing.Point(0, 0)
         Me.TabControl1.Name = "TabControl1"
+        Me.TabControl1.Size = New System.Drawing.Size(792, 546)
         Me.TabControl1.SelectedIndex = 0
         Me.TabControl1.Controls.AddRange(New System.Windows.Forms.Control() {Me.TabPage1, Me.TabPage2, Me.TabPage3, Me.TabPage4, Me.TabPage5, Me.TabPage6})
         '
@@ -624,7 +626,9 @@ Partial Public Class frmMain
         '
         'TabPage1
         '
+        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
         Me.TabPage1.Name = "TabPage1"
+        Me.TabPage1.Size = New System.Drawing.Size(784, 520)
         Me.TabPage1.Text = "Browser"
         Me.TabPage1.Controls.Add(Me.Button19)
         Me.TabPage1.Controls.Add(Me.Button18)
@@ -637,7 +641,9 @@ Partial Public Class frmMain
         '
         'TabPage2
         '
+        Me.TabPage2.Location = New System.Drawing.Point(4, 22)
         Me.TabPage2.Name = "TabPage2"
+        Me.TabPage2.Size = New System.Drawing.Size(784, 520)
         Me.TabPage2.Text = "Deleting Domains"
         Me.TabPage2.Controls.Add(Me.Button2)
         Me.TabPage2.Controls.Add(Me.Button22)
@@ -650,7 +656,9 @@ Partial Public Class frmMain
         '
         'TabPage3
         '
+        Me.TabPage3.Location = New System.Drawing.Point(4, 22)
         Me.TabPage3.Name = "TabPage3"
+        Me.TabPage3.Size = New System.Drawing.Size(784, 520)
         Me.TabPage3.Text = "Expired Domains"
         Me.TabPage3.Controls.Add(Me.Label19)
         Me.TabPage3.Controls.Add(Me.TextBox3)
@@ -668,7 +676,9 @@ Partial Public Class frmMain
         '
         'TabPage4
         '
+        Me.TabPage4.Location = New System.Drawing.Point(4, 22)
         Me.TabPage4.Name = "TabPage4"
+        Me.TabPage4.Size = New System.Drawing.Size(784, 520)
         Me.TabPage4.Text = "List Cleaner"
         Me.TabPage4.Controls.Add(Me.Button38)
         Me.TabPage4.Controls.Add(Me.Button31)
@@ -678,7 +688,9 @@ Partial Public Class frmMain
         '
         'TabPage5
         '
+        Me.TabPage5.Location = New System.Drawing.Point(4, 22)
         Me.TabPage5.Name = "TabPage5"
+        Me.TabPage5.Size = New System.Drawing.Size(784, 520)
         Me.TabPage5.Text = "Keywords"
         Me.TabPage5.Controls.Add(Me.GroupBox2)
         Me.TabPage5.Controls.Add(Me.GroupBox3)
@@ -694,7 +706,9 @@ Partial Public Class frmMain
         '
         'TabPage6
         '
+        Me.TabPage6.Location = New System.Drawing.Point(4, 22)
         Me.TabPage6.Name = "TabPage6"
+        Me.TabPage6.Size = New System.Drawing.Size(784, 520)
         Me.TabPage6.Text = "Domain Grabber"
         Me.TabPage6.Controls.Add(Me.GroupBox6)
         Me.TabPage6.Controls.Add(Me.GroupBox7)
@@ -903,6 +917,7 @@ Partial Public Class frmMain
         '
         'Label10
         '
+        Me.Label10.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label10.Location = New System.Drawing.Point(8, 456)
         Me.Label10.Name = "Label10"
         Me.Label10.Size = New System.Drawing.Size(120, 16)
@@ -910,6 +925,7 @@ Partial Public Class frmMain
         '
         'ProgressBar1
         '
+        Me.ProgressBar1.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ProgressBar1.Location = New System.Drawing.Point(136, 454)
         Me.ProgressBar1.Name = "ProgressBar1"
         Me.ProgressBar1.Size = New System.Drawing.Size(636, 16)
@@ -998,6 +1014,7 @@ Partial Public Class frmMain
         '
         'Label17
         '
+        Me.Label17.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label17.Location = New System.Drawing.Point(8, 456)
         Me.Label17.Name = "Label17"
         Me.Label17.Size = New System.Drawing.Size(120, 16)
@@ -1005,6 +1022,7 @@ Partial Public Class frmMain
         '
         'ProgressBar3
         '
+        Me.ProgressBar3.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ProgressBar3.Location = New System.Drawing.Point(136, 454)
         Me.ProgressBar3.Name = "ProgressBar3"
         Me.ProgressBar3.Size = New System.Drawing.Size(636, 16)
@@ -1036,6 +1054,7 @@ Partial Public Class frmMain
         '
         'Label1
         '
+        Me.Label1.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.Label1.Location = New System.Drawing.Point(8, 456)
         Me.Label1.Name = "Label1"
         Me.Label1.Size = New System.Drawing.Size(120, 16)
@@ -1043,6 +1062,7 @@ Partial Public Class frmMain
         '
         'ProgressBar2
         '
+        Me.ProgressBar2.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ProgressBar2.Location = New System.Drawing.Point(136, 454)
         Me.ProgressBar2.Name = "ProgressBar2"
         Me.ProgressBar2.Size = New System.Drawing.Size(636, 16)
@@ -1207,12 +1227,14 @@ Partial Public Class frmMain
         '
         'ProgressBar4
         '
+        Me.ProgressBar4.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left), System.Windows.Forms.AnchorStyles)
         Me.ProgressBar4.Location = New System.Drawing.Point(8, 454)
         Me.ProgressBar4.Name = "ProgressBar4"
         Me.ProgressBar4.Size = New System.Drawing.Size(376, 16)
         '
         'ProgressBar5
         '
+        Me.ProgressBar5.Anchor = CType(((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left) Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
         Me.ProgressBar5.Location = New System.Drawing.Point(396, 454)
         Me.ProgressBar5.Name = "ProgressBar5"
         Me.ProgressBar5.Size = New System.Drawing.Size(376, 16)
