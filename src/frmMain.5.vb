@@ -364,7 +364,7 @@ Partial Public Class frmMain
             ' range.
             ProgressBar5.Value = i
             If stopnow Then
-                ProgressBar4.Value = 0
+                ProgressBar5.Value = 0
                 StatusBar1.Panels(0).Text = "Stopped"
                 Exit Sub
             End If
@@ -396,6 +396,25 @@ Partial Public Class frmMain
         objItem.SubItems.Add("-")
         objItem.SubItems.Add("-")
         TextBox7.Text = ""
+    End Sub
+
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        ' Hands the keyword lists on: each keyword, with each prefix and each suffix or none, and
+        ' each extension makes a name, added to the availability list as Button41 adds one.
+        Dim prefixes As New ArrayList(ListBox1.Items)
+        Dim suffixes As New ArrayList(ListBox2.Items)
+        prefixes.Insert(0, "")
+        suffixes.Insert(0, "")
+        For Each keyword As String In ListBox4.Items
+            For Each prefix As String In prefixes
+                For Each suffix As String In suffixes
+                    For Each extension As String In ListBox3.Items
+                        TextBox7.Text = prefix & keyword & suffix & If(extension.StartsWith("."), "", ".") & extension
+                        Button41_Click(sender, e)
+                    Next
+                Next
+            Next
+        Next
     End Sub
 
     Private Sub ListView3_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView3.SelectedIndexChanged

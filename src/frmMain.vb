@@ -428,6 +428,7 @@ Partial Public Class frmMain
         Me.Button41 = New System.Windows.Forms.Button()
         Me.Button40 = New System.Windows.Forms.Button()
         Me.Button33 = New System.Windows.Forms.Button()
+        Me.Button14 = New System.Windows.Forms.Button()
         Me.ListView4 = New System.Windows.Forms.ListView()
         Me.ProgressBar4 = New System.Windows.Forms.ProgressBar()
         Me.ProgressBar5 = New System.Windows.Forms.ProgressBar()
@@ -700,6 +701,7 @@ Partial Public Class frmMain
         Me.TabPage5.Controls.Add(Me.Button41)
         Me.TabPage5.Controls.Add(Me.Button40)
         Me.TabPage5.Controls.Add(Me.Button33)
+        Me.TabPage5.Controls.Add(Me.Button14)
         Me.TabPage5.Controls.Add(Me.ListView4)
         Me.TabPage5.Controls.Add(Me.ProgressBar4)
         Me.TabPage5.Controls.Add(Me.ProgressBar5)
@@ -1214,6 +1216,13 @@ Partial Public Class frmMain
         Me.Button33.Name = "Button33"
         Me.Button33.Size = New System.Drawing.Size(100, 24)
         Me.Button33.Text = "Save List..."
+        '
+        'Button14
+        '
+        Me.Button14.Location = New System.Drawing.Point(454, 176)
+        Me.Button14.Name = "Button14"
+        Me.Button14.Size = New System.Drawing.Size(100, 24)
+        Me.Button14.Text = "Generate"
         '
         'ListView4
         '

@@ -61,6 +61,14 @@ Module Ui
                End Sub
     End Function
 
+    ''' <summary>An answer to an InputBox: the user types text and clicks OK.</summary>
+    Function Typing(ByVal text As String) As Action(Of Form)
+        Return Sub(d)
+                   d.Controls.OfType(Of TextBox)().First().Text = text
+                   d.Controls.OfType(Of Button)().First(Function(b) b.Text = "OK").PerformClick()
+               End Sub
+    End Function
+
     ''' <summary>Lets the form's events run until done() holds or the time is up.</summary>
     Function WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
         Dim until = Date.Now.AddSeconds(seconds)
