@@ -23,6 +23,7 @@ Public Class BrowserTests
 
     <Fact>
     Public Sub LicenceAndVersionMarkersDisableTheWorkingTabs()
+        DFT().DeleteValue("M", False)
         Using f = Start()
             Assert.True(WaitFor(Function() f.txtURL.Text.Contains("about.php")))
             Assert.True(f.TabPage2.Enabled)

@@ -15,10 +15,10 @@ Module Ui
         Return Registry.LocalMachine.CreateSubKey("Software\DFT")
     End Function
 
-    ''' <summary>Shows a new frmMain; the dialogs that its Load opens are closed.</summary>
-    Function Start() As ZensaFen.frmMain
+    ''' <summary>Shows a new frmMain; the dialogs that its Load opens are closed, or answered.</summary>
+    Function Start(Optional ByVal answer As Action(Of Form) = Nothing) As ZensaFen.frmMain
         Dim f As New ZensaFen.frmMain()
-        Answering(Sub() f.Show())
+        Answering(Sub() f.Show(), answer)
         Return f
     End Function
 
