@@ -1,9 +1,5 @@
 Public Class DeletingListTests
 
-    Private Function Names(ByVal list As ListView) As String
-        Return String.Join(" ", list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-    End Function
-
     <Fact>
     Public Sub DownloadFillsTheListAndARowGoesToTheGrabber()
         Using f = Start()

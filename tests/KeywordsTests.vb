@@ -1,9 +1,5 @@
 Public Class KeywordsTests
 
-    Private Function Names(ByVal list As ListView) As String
-        Return String.Join(" ", list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-    End Function
-
     <Fact>
     Public Sub GenerateMakesANameOfEachKeywordPrefixSuffixAndExtension()
         Using f = Start()

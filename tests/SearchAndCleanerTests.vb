@@ -2,10 +2,6 @@ Imports System.Net
 
 Public Class SearchAndCleanerTests
 
-    Private Function Names(ByVal list As ListView) As String
-        Return String.Join(" ", list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
-    End Function
-
     <Fact>
     Public Sub SearchListsTheMatchingExpiredNames()
         Using f = Start()

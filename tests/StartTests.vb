@@ -20,11 +20,10 @@ Public Class StartTests
         Using f = Start()
             f.TabControl1.SelectedTab = f.TabPage2
             Answering(Sub() Click(f, "Button22_Click"), Pick(f.OpenFile, path))
-            Dim names = Function() String.Join(" ", f.ListView1.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
             Click(f, "ListView1_ColumnClick", New ColumnClickEventArgs(1))
-            Assert.Equal("bbb.com cc.org a.net", names())
+            Assert.Equal("bbb.com cc.org a.net", Names(f.ListView1))
             Click(f, "ListView1_ColumnClick", New ColumnClickEventArgs(1))
-            Assert.Equal("a.net cc.org bbb.com", names())
+            Assert.Equal("a.net cc.org bbb.com", Names(f.ListView1))
         End Using
     End Sub
 

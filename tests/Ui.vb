@@ -69,6 +69,11 @@ Module Ui
                End Sub
     End Function
 
+    ''' <summary>The names in a list, in its order.</summary>
+    Function Names(ByVal list As ListView) As String
+        Return String.Join(" ", list.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+    End Function
+
     ''' <summary>Lets the form's events run until done() holds or the time is up.</summary>
     Function WaitFor(ByVal done As Func(Of Boolean), Optional ByVal seconds As Integer = 15) As Boolean
         Dim until = Date.Now.AddSeconds(seconds)
