@@ -73,12 +73,14 @@ Public Class GrabberTests
     End Sub
 
     <Fact>
-    Public Sub MenuWhoisRemoveAndClear()
+    Public Sub MenuCopyWhoisRemoveAndClear()
         Using f = Grabber("demo", "secret")
             Row(f, "takenname.com")
             Row(f, "nobodyhasthis.org")
             Row(f, "third.com")
             f.ListView5.Items(1).Selected = True
+            Click(f, "MenuItem7_Click")
+            Assert.Equal("nobodyhasthis.org", Clipboard.GetText())
             Seen.Clear()
             Answering(Sub() Click(f, "MenuItem38_Click"))
             Assert.Equal({"ZensaFen: No match for ""NOBODYHASTHIS.ORG""." & vbCrLf}, Seen)
