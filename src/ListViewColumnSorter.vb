@@ -9,8 +9,8 @@ Public Class ListViewColumnSorter
     Public Property Order As SortOrder = SortOrder.None
 
     Public Function Compare(ByVal x As Object, ByVal y As Object) As Integer Implements IComparer.Compare
-        Dim a As String = CType(x, ListViewItem).SubItems(SortColumn).Text
-        Dim b As String = CType(y, ListViewItem).SubItems(SortColumn).Text
+        Dim a As String = Cell(x)
+        Dim b As String = Cell(y)
         Dim result As Integer
         If IsNumeric(a) And IsNumeric(b) Then
             result = Decimal.Compare(CDec(a), CDec(b))
@@ -25,6 +25,12 @@ Public Class ListViewColumnSorter
             Case Else
                 Return 0
         End Select
+    End Function
+
+    ' A row is sorted in as soon as it is added, before its subitems are: a missing column reads as empty.
+    Private Function Cell(ByVal item As Object) As String
+        Dim subItems As ListViewItem.ListViewSubItemCollection = CType(item, ListViewItem).SubItems
+        Return If(SortColumn < subItems.Count, subItems(SortColumn).Text, "")
     End Function
 
 End Class

@@ -14,7 +14,7 @@ Public Class StartTests
     End Sub
 
     <Fact>
-    Public Sub ColumnClickSortsByNumberThenReverses()
+    Public Sub ColumnClickSortsByNumberThenReversesAndALoadKeepsColumns()
         Dim path = IO.Path.GetTempFileName()
         IO.File.WriteAllLines(path, {"bbb.com,2", "a.net,10", "cc.org,9"})
         Using f = Start()
@@ -24,6 +24,9 @@ Public Class StartTests
             Assert.Equal("bbb.com cc.org a.net", Names(f.ListView1))
             Click(f, "ListView1_ColumnClick", New ColumnClickEventArgs(1))
             Assert.Equal("a.net cc.org bbb.com", Names(f.ListView1))
+            ' Each row of a load into the sorted list keeps its columns.
+            Answering(Sub() Click(f, "Button22_Click"), Pick(f.OpenFile, path))
+            Assert.All(f.ListView1.Items.Cast(Of ListViewItem), Sub(i) Assert.Equal(8, i.SubItems.Count))
         End Using
     End Sub
 
