@@ -38,4 +38,13 @@ Partial Public Class frmMain
         Button26_Click(Me, EventArgs.Empty)
     End Sub
 
+    ' Under Mono, rows added to a Details list while its tab is hidden are laid over the list's
+    ' header when the tab shows again; a layout pass on the shown tab's lists brings it back.
+    Private Sub TabControl1_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TabControl1.SelectedIndexChanged
+        For Each list As ListView In TabControl1.SelectedTab.Controls.OfType(Of ListView)()
+            list.BeginUpdate()
+            list.EndUpdate()
+        Next
+    End Sub
+
 End Class
