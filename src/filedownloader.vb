@@ -86,7 +86,8 @@ Public Class FileDownloader
                 End If
 
                 Dim ipercentage = FormatNumber(iByteSize / contentlength * 100, 1)
-                progress.Value = ipercentage
+                ' A server that sends no length gives -1, and then there is no percentage to show.
+                If contentlength > 0 Then progress.Value = ipercentage
                 status.Panels(0).Text = KbPerSecond & " kb/s " & FormatNumber((contentlength - iByteSize) / (KbPerSecond * 1024) / 60, 0) & " Minutes remaining"
 
             Loop While iData > 0
@@ -103,7 +104,9 @@ Public Class FileDownloader
 
             parentfrm.loadlist()
 
-        Catch
+        Catch ex As Exception
+            fs.Close()
+            status.Panels(0).Text = ex.Message
         End Try
     End Sub
 

@@ -17,6 +17,40 @@ Public Class DeletingListTests
     End Sub
 
     <Fact>
+    Public Sub ADownloadWithoutALengthLoadsAndAFailedOneSaysWhy()
+        Const url = "http://www.pool.com/Downloads/PoolDeletingDomainsList.zip"
+        Dim zip = New WebClient().DownloadData(url)
+        ' A proxy that answers with the list and no Content-Length, as some servers do.
+        Dim server As New Sockets.TcpListener(IPAddress.Loopback, 0)
+        server.Start()
+        server.BeginAcceptTcpClient(Sub(r)
+                                        Using c = server.EndAcceptTcpClient(r), s = c.GetStream()
+                                            s.Read(New Byte(4095) {}, 0, 4096)
+                                            Dim head = Text.Encoding.ASCII.GetBytes("HTTP/1.0 200 OK" & vbCrLf & vbCrLf)
+                                            s.Write(head, 0, head.Length)
+                                            s.Write(zip, 0, zip.Length)
+                                        End Using
+                                    End Sub, Nothing)
+        Dim proxy = WebRequest.DefaultWebProxy
+        Using f = Start()
+            f.TabControl1.SelectedTab = f.TabPage2
+            Try
+                WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & CType(server.LocalEndpoint, IPEndPoint).Port)
+                Click(f, "Button2_Click")
+                Assert.True(WaitFor(Function() f.StatusBar1.Panels(0).Text = "All domains loaded"))
+                Assert.Equal(5, f.ListView1.Items.Count)
+                ' Then nothing listens there.
+                server.Stop()
+                Dim refused = Assert.Throws(Of WebException)(Function() WebRequest.Create(url).GetResponse()).Message
+                Click(f, "Button2_Click")
+                Assert.True(WaitFor(Function() f.StatusBar1.Panels(0).Text = refused))
+            Finally
+                WebRequest.DefaultWebProxy = proxy
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub EachFilterCutsTheList()
         Dim path = IO.Path.GetTempFileName()
         IO.File.WriteAllLines(path, {"carparts.com,12/16/2026", "car-rental.com,12/17/2026", "cars4u.net,12/17/2026", "bestcar.net,x", "longcarname.org,y"})
