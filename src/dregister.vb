@@ -57,7 +57,8 @@ Public Class dregister
             item.SubItems(2).Text = CStr(CInt(item.SubItems(2).Text) + 1)
 
         Catch ex As Exception
-
+            ' The row leaves "Attempting to register", so the grabber tries it again.
+            item.SubItems(3).Text = ex.Message
         End Try
 
     End Sub

@@ -32,9 +32,17 @@ Public Class GrabberTests
 
     <Fact>
     Public Sub ARefusedAttemptShowsTheReasonAndIsTriedAgain()
+        Dim proxy = WebRequest.DefaultWebProxy
         Using f = Grabber("demo", "wrong")
             Dim taken = Row(f, "takenname.com")
-            Click(f, "Button36_Click")
+            ' A proxy on a closed port: the registrar can't be reached, and the row says so.
+            WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:9")
+            Try
+                Click(f, "Button36_Click")
+                Assert.True(WaitFor(Function() taken.SubItems(3).Text.Contains("ConnectFailure")))
+            Finally
+                WebRequest.DefaultWebProxy = proxy
+            End Try
             Assert.True(WaitFor(Function() taken.SubItems(3).Text = "Bad User name or Password"))
             Click(f, "Button35_Click")
             f.TextBox5.Text = "secret"
