@@ -12,13 +12,13 @@ Partial Public Class warning
 
     Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CheckBox1.CheckedChanged
         If CheckBox1.Checked = True Then
-            Dim R As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software", True)
-            Dim DFT As Microsoft.Win32.RegistryKey = R.CreateSubKey("DFT")
+            Dim DFT As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\DFT")
             DFT.SetValue("W", 1)
+            DFT.Close()
         Else
-            Dim R As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey("Software", True)
-            Dim DFT As Microsoft.Win32.RegistryKey = R.CreateSubKey("DFT")
+            Dim DFT As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("Software\DFT")
             DFT.SetValue("W", 0)
+            DFT.Close()
         End If
     End Sub
 
