@@ -348,7 +348,13 @@ Partial Public Class frmMain
                     ListView4.Items(i).ForeColor = Color.Gray
                     ListView4.Items(i).SubItems(1).Text = "Reserved"
                 Catch
-                    strReply = Org.Mentalis.Utilities.WhoisResolver.Whois(ListView4.Items(i).Text)
+                    ' Whois refuses a name with no extension, or one ending in a dot; its reason
+                    ' has no marker, so the row is marked Reserved.
+                    Try
+                        strReply = Org.Mentalis.Utilities.WhoisResolver.Whois(ListView4.Items(i).Text)
+                    Catch ex As ArgumentException
+                        strReply = ex.Message
+                    End Try
                     ' A reply counts as available only when it contains one of these
                     ' case-sensitive markers; any other reply is recorded as Reserved.
                     If strReply.IndexOf("No match") > -1 Or strReply.IndexOf("AVAIL") > -1 Or strReply.IndexOf("Not found") > -1 Or strReply.IndexOf("NOTFOUND") > -1 Or strReply.IndexOf("No match") > -1 Then

@@ -26,13 +26,14 @@ Public Class KeywordsTests
     Public Sub CheckMarksTakenNamesReservedAndFreeOnesAvailable()
         Using f = Start()
             f.TabControl1.SelectedTab = f.TabPage5
-            For Each name In {"takenname.com", "vendor.example", "nobodyhasthis.net"}
+            ' A name without an extension has no whois server to ask.
+            For Each name In {"takenname.com", "vendor.example", "nobodyhasthis.net", "mybrand"}
                 f.TextBox7.Text = name
                 Click(f, "Button41_Click")
             Next
             Click(f, "Button40_Click")
             Dim status = f.ListView4.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text & " " & i.ForeColor.Name)
-            Assert.Equal({"Reserved Gray", "Reserved Gray", "Available Green"}, status)
+            Assert.Equal({"Reserved Gray", "Reserved Gray", "Available Green", "Reserved Gray"}, status)
             Assert.Equal("Finished", f.StatusBar1.Panels(0).Text)
         End Using
     End Sub

@@ -13,7 +13,7 @@ Public Class WhoisResolver
     Public Shared Function Whois(ByVal domain As String) As String
         If (domain Is Nothing) Then Throw New ArgumentNullException
         Dim lastPoint As Integer = domain.LastIndexOf(".")
-        If (lastPoint < 0 OrElse lastPoint = domain.Length) Then Throw New ArgumentException
+        If (lastPoint < 0 OrElse lastPoint = domain.Length - 1) Then Throw New ArgumentException
         Dim result As String = ""
         Dim socket As System.Net.Sockets.Socket = Nothing
         Try
