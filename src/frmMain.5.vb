@@ -28,6 +28,8 @@ Partial Public Class frmMain
         If System.IO.File.Exists(path) = True Then
             Dim objReader As New System.IO.StreamReader(path)
             Do
+                ' A read that fails leaves Nothing here, which ends the loop.
+                strLine = Nothing
                 strLine = objReader.ReadLine()
                 ' Comparing with Nothing treats an empty string as equal, so blank lines are
                 ' skipped along with the end of the file.
@@ -62,6 +64,7 @@ Partial Public Class frmMain
                     If stopnow Then
                         Label1.Text = ListView2.Items.Count & " Domains"
                         StatusBar1.Panels(0).Text = "Stopped"
+                        objReader.Close()
                         Exit Sub
                     End If
                     Label1.Text = ListView2.Items.Count & " Domains"
@@ -74,6 +77,7 @@ Partial Public Class frmMain
             stopnow = True
             Label1.Text = ListView2.Items.Count & " Domains"
             StatusBar1.Panels(0).Text = "All domains loaded"
+            If Err.Number <> 0 Then StatusBar1.Panels(0).Text = "The list could not be read"
         End If
     End Sub
 
