@@ -9,11 +9,6 @@ Imports ICSharpCode.SharpZipLib.Core
 Imports System.Security.Cryptography
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
     Private Sub Button38_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button38.Click
         ' Clearing FileName first makes a cancelled dialog leave it empty, which ends the handler.
         OpenFile.FileName = ""

@@ -2,12 +2,6 @@ Imports System.ComponentModel
 Imports Microsoft.Win32
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         progtitle = "ZensaFen"
         version = GetType(frmMain).Assembly.GetName().Version.ToString()

@@ -10,13 +10,6 @@ Imports Microsoft.VisualBasic
 
 
 Partial Public Class frmMain
-    Inherits System.Windows.Forms.Form
-
-
-#Region " Windows Form Designer generated code "
-
-#End Region
-
     Private Sub Button33_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button33.Click
         ' Clearing the name first means a cancelled dialog leaves a zero length, so no file is
         ' opened.
