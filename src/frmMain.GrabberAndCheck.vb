@@ -30,28 +30,28 @@ Partial Public Class frmMain
                 ' skipped along with the end of the file.
                 If strLine <> Nothing Then
                     Dim vals As Object
-                    Dim t As String
-                    Dim sig As String
+                    Dim domain As String
+                    Dim name As String
                     ' A comma at position 0 does not count, so such a line is taken whole as the
                     ' domain; fields after the second are ignored.
                     If strLine.IndexOf(",") > 0 Then
                         vals = Split(strLine, ",")
-                        t = vals(0)
-                        sig = vals(1)
+                        domain = vals(0)
+                        name = vals(1)
                     Else
-                        t = strLine
-                        sig = "-"
+                        domain = strLine
+                        name = "-"
                     End If
-                    Dim strText As String = LCase(t)
+                    Dim strText As String = LCase(domain)
                     If strText <> "" Then
                         ' Length of the name minus the length getextension returns; for an
                         ' 11-character name with a 4-character extension this gives 7.
-                        Dim strPrice = strText.Length - getextension(strText).length
+                        Dim length = strText.Length - getextension(strText).length
                         Dim objItem As ListViewItem
                         objItem = ListView2.Items.Add(strText)
-                        objItem.SubItems.Add(sig)
+                        objItem.SubItems.Add(name)
                         objItem.SubItems.Add(getextension(strText))
-                        objItem.SubItems.Add(strPrice)
+                        objItem.SubItems.Add(length)
                         Label1.Text = ListView1.Items.Count & " Domains"
                     End If
                     ' DoEvents lets a Button39 click set stopnow in the middle of the load; the
@@ -389,13 +389,13 @@ Partial Public Class frmMain
             Exit Sub
         End If
 
-        Dim strPrice = strText.Length - getextension(strText).length
+        Dim length = strText.Length - getextension(strText).length
         Dim objItem As ListViewItem
         objItem = ListView4.Items.Add(strText)
         ' The status column starts as "-" until a Button40 check fills it in.
         objItem.SubItems.Add("-")
         objItem.SubItems.Add(getextension(strText))
-        objItem.SubItems.Add(strPrice)
+        objItem.SubItems.Add(length)
         objItem.SubItems.Add("-")
         objItem.SubItems.Add("-")
         objItem.SubItems.Add("-")

@@ -253,8 +253,8 @@ Partial Public Class frmMain
     End Sub
 
     Private Sub MenuItem8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem8.Click
-        Dim acc As howto = New howto
-        acc.ShowDialog(Me)
+        Dim help As howto = New howto
+        help.ShowDialog(Me)
     End Sub
 
     Private Sub MenuItem7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem7.Click
