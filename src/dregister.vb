@@ -21,10 +21,9 @@ Public Class dregister
     Sub registerNow()
         Dim tld As String
         Dim sld As String
-        Dim fqdn As String = domain
-    
-        sld = fqdn.Substring(0, fqdn.IndexOf("."))
-        tld = fqdn.Substring(fqdn.LastIndexOf(".") + 1, fqdn.Length - fqdn.LastIndexOf(".") - 1)
+
+        sld = domain.Substring(0, domain.IndexOf("."))
+        tld = domain.Substring(domain.LastIndexOf(".") + 1, domain.Length - domain.LastIndexOf(".") - 1)
 
 
         Dim myWebClient As New WebClient()

@@ -52,15 +52,12 @@ Public Class FileDownloader
         bReadData = New Byte(1023) {}
 
         Dim iByteSize As Integer = 0
-        Dim ByteCount As Integer
         Dim theResponse As System.Net.HttpWebResponse
         Dim iData As Integer
         Dim contentlength As Integer
         Dim KbPerSecond As Double
         Dim T1 As Date
-        Dim LastSpeedUpdateSecond As Integer
         Dim LastSpeedUpdateBytes As Integer
-        Dim RemainingSeconds As Double
 
         Try
             progress.Value = 0
@@ -68,7 +65,7 @@ Public Class FileDownloader
             Dim NetRequest As System.Net.HttpWebRequest
             NetRequest = CType(WebRequest.Create(sURL), HttpWebRequest)
             theResponse = CType(NetRequest.GetResponse, HttpWebResponse)
-            Dim FileStm As Stream = NetRequest.GetResponse.GetResponseStream()
+            Dim FileStm As Stream = theResponse.GetResponseStream()
 
 
             contentlength = CInt(theResponse.ContentLength)
@@ -80,7 +77,7 @@ Public Class FileDownloader
                 ' Calculate download speed and how much time is remaining
                 iByteSize += iData
                 If Date.Now.Second <> T1.Second Then
-                    KbPerSecond = CDbl(FormatNumber(CDbl(iByteSize - LastSpeedUpdateBytes) / 1024, 1))
+                    KbPerSecond = CDbl(FormatNumber((iByteSize - LastSpeedUpdateBytes) / 1024, 1))
                     LastSpeedUpdateBytes = iByteSize
                     T1 = Date.Now
                 End If

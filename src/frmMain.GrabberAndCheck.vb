@@ -190,7 +190,6 @@ Partial Public Class frmMain
     End Sub
 
     Function grabit(ByVal item As ListViewItem)
-        Dim d = item.Text
         ' Label26 counts attempts started; once it reaches the NumericUpDown2 limit, the grabber
         ' is stopped through Button35 instead of starting another.
         If CInt(Label26.Text) >= CInt(NumericUpDown2.Text) Then
@@ -202,7 +201,7 @@ Partial Public Class frmMain
             item.SubItems(3).Text = "Attempting to register"
             Dim reg As New dregister
             Dim regThread As New Thread(AddressOf reg.registerNow)
-            reg.domain = d
+            reg.domain = item.Text
             reg.item = item
             reg.username = TextBox6.Text
             reg.password = TextBox5.Text
