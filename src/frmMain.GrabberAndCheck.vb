@@ -151,42 +151,37 @@ Partial Public Class frmMain
         ' Only rows dated today that are not yet "Successfully Registered" count as pending; when
         ' none are left, Timer3 is stopped and the run ends.
         For i = 0 To ListView5.Items.Count - 1
-            Select Case ListView5.Items(i).SubItems(1).Text = Date.Today.ToShortDateString And ListView5.Items(i).SubItems(3).Text <> "Successfully Registered"
-                Case True
-                    notdone += 1
-            End Select
+            If ListView5.Items(i).SubItems(1).Text = Date.Today.ToShortDateString And ListView5.Items(i).SubItems(3).Text <> "Successfully Registered" Then
+                notdone += 1
+            End If
         Next
         ' The cursor wraps back to the start once it sits on the last row, so the scan below
         ' begins again at row 0 and the rows are visited round-robin.
         If grabberindex + 1 > ListView5.Items.Count - 1 Then grabberindex = -1
-        Select Case notdone
-            Case 0
-                StatusBar1.Panels(0).Text = "Finished."
-                Timer3.Enabled = False
-                Exit Sub
-        End Select
+        If notdone = 0 Then
+            StatusBar1.Panels(0).Text = "Finished."
+            Timer3.Enabled = False
+            Exit Sub
+        End If
         For b = grabberindex + 1 To ListView5.Items.Count - 1
-            Select Case ListView5.Items(b).SubItems(1).Text = Date.Today.ToShortDateString And ListView5.Items(b).SubItems(3).Text <> "Successfully Registered"
-                Case True
-                    newitem = b
-                    Exit For
-            End Select
+            If ListView5.Items(b).SubItems(1).Text = Date.Today.ToShortDateString And ListView5.Items(b).SubItems(3).Text <> "Successfully Registered" Then
+                newitem = b
+                Exit For
+            End If
         Next
-        Select Case newitem
-            Case -1
-                grabberindex = -1
-                ' Recursion goes at most one level deep: notdone is nonzero here, so a scan from
-                ' row 0 always finds a pending row.
-                Call domainGrab()
-            Case Else
-                grabberindex = newitem
-                ' A row still marked "Attempting to register" is passed over so no tick starts a
-                ' second thread for it, yet the cursor still moves past it.
-                Select Case ListView5.Items(grabberindex).SubItems(3).Text <> "Attempting to register"
-                    Case True
-                        Call grabit(ListView5.Items(grabberindex))
-                End Select
-        End Select
+        If newitem = -1 Then
+            grabberindex = -1
+            ' Recursion goes at most one level deep: notdone is nonzero here, so a scan from
+            ' row 0 always finds a pending row.
+            Call domainGrab()
+        Else
+            grabberindex = newitem
+            ' A row still marked "Attempting to register" is passed over so no tick starts a
+            ' second thread for it, yet the cursor still moves past it.
+            If ListView5.Items(grabberindex).SubItems(3).Text <> "Attempting to register" Then
+                Call grabit(ListView5.Items(grabberindex))
+            End If
+        End If
     End Sub
 
     Function grabit(ByVal item As ListViewItem)
