@@ -184,7 +184,7 @@ Partial Public Class frmMain
         End If
     End Sub
 
-    Function grabit(ByVal item As ListViewItem)
+    Sub grabit(ByVal item As ListViewItem)
         ' Label26 counts attempts started; once it reaches the NumericUpDown2 limit, the grabber
         ' is stopped through Button35 instead of starting another.
         If CInt(Label26.Text) >= CInt(NumericUpDown2.Text) Then
@@ -204,7 +204,7 @@ Partial Public Class frmMain
             ' row itself to update.
             regThread.Start()
         End If
-    End Function
+    End Sub
 
     Private Sub Button35_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button35.Click
         Timer2.Enabled = False
